@@ -1,0 +1,68 @@
+Imports System.IO
+Imports System.Threading
+
+Public Class MapDrive
+
+    Private Sub MapDrive_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'set the form icon
+        Me.Icon = Main.ico
+        'Remove the drive letters that are currently in use from the list displayed to the user.
+        For Each objDrive As DriveInfo In DriveInfo.GetDrives
+            ' DriveInfo.Name has the form "C:\", so its first two characters match the list
+            ' entries; removing an entry that is not listed does nothing.
+            DriveLetter.Items.Remove(objDrive.Name.Substring(0, 2))
+        Next
+        UserName.Text = Thread.CurrentPrincipal.Identity.Name
+
+    End Sub
+
+    Private Sub CreateMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateMap.Click
+        Try
+            Dim persistent As String
+            If PersistentConn.Checked Then
+                ' These are the values the /PERSISTENT switch takes.
+                persistent = "Yes"
+            Else
+                persistent = "No"
+            End If
+            'if no password is entered, the current logged on user is used without prompting for a password
+            If Password.Text = "" Then
+                Dim loadnow As New ProcessStartInfo
+                loadnow.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
+                loadnow.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
+                ' Net runs without being waited on, so the list entry below is added whatever
+                ' net's result.
+                Process.Start(loadnow)
+            Else
+                Dim loadnow2 As New ProcessStartInfo
+                loadnow2.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
+                ' The password goes as the positional argument right after the remote path.
+                loadnow2.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " " & QuoteArg(Password.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
+                Process.Start(loadnow2)
+            End If
+            'Add proper information into maps listview
+            With Main.maps.Items.Add(DriveLetter.Text)
+                .SubItems.Add(RemotePath.Text)
+                .SubItems.Add(persistent)
+                .SubItems.Add(UserName.Text)
+            End With
+            Me.Close()
+        Catch
+            MessageBox.Show("Error connecting to server.")
+        End Try
+    End Sub
+
+    'Wraps a user supplied value in quotes so it is passed to net as a single argument.
+    Private Shared Function QuoteArg(ByVal value As String) As String
+        If value Is Nothing Then
+            value = ""
+        End If
+        ' Embedded quotes are removed so a value cannot close its quotes early and add arguments
+        ' to net.
+        Return """" & value.Replace("""", "") & """"
+    End Function
+
+    Private Sub CancelMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelMap.Click
+        Me.Close()
+    End Sub
+End Class
