@@ -1,0 +1,44 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Each test drives the program's own forms, as My.Forms makes them, and closes them after.
+Public Class MainTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            form.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StartListsUsershares()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sharemanager-test")).FullName
+        FileServiceStub.RunNet("usershare add smtest_start " & folder)
+        Try
+            ShareManager.My.Forms.Main.Show()
+            Dim row As ListViewItem = ShareManager.My.Forms.Main.shares.FindItemWithText("smtest_start")
+            Assert.NotNull(row)
+            Assert.Equal(folder, row.SubItems(1).Text)
+        Finally
+            FileServiceStub.RunNet("usershare delete smtest_start")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HelpAboutShowsTheBoxAndOkClosesIt()
+        ShareManager.My.Forms.Main.Show()
+        ShareManager.My.Forms.Main.AboutToolStripMenuItem.PerformClick()
+        Dim about As AboutBox1 = ShareManager.My.Forms.AboutBox1
+        Assert.True(about.Visible)
+        about.OKButton.PerformClick()
+        Assert.True(about.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub FileExitClosesMain()
+        Dim main As Main = ShareManager.My.Forms.Main
+        main.Show()
+        main.ExitToolStripMenuItem.PerformClick()
+        Assert.True(main.IsDisposed)
+    End Sub
+End Class
