@@ -1,6 +1,6 @@
 ' Stand-in for the Windows file-sharing service (LanmanServer) that GetObject reaches through
 ' ADSI as "WinNT://<machine>/LanmanServer,FileService", which Mono cannot reach. Its shares are
-' this machine's Samba usershares, read with Samba's `net usershare`. The project compiles this
+' this machine's Samba usershares, read and written with Samba's `net usershare`. The project compiles this
 ' file only where the OS is not Windows; there, GetObject in Main and CreateShare calls the
 ' function below instead of Visual Basic's.
 Module FileServiceStub
@@ -28,11 +28,26 @@ Module FileServiceStub
             Return output
         End Using
     End Function
+
+    ' Puts a value in double quotes so that net gets it as one argument, backslashes and quotes
+    ' kept.
+    Friend Function Quote(ByVal value As String) As String
+        Return """" & value.Replace("\", "\\").Replace("""", "\""") & """"
+    End Function
 End Module
 
 ' The file service: enumerating it gives the usershares, as `net usershare info` lists them.
+' Create and Delete take the class name "FileShare", the only class asked for.
 Public Class FileService
     Implements IEnumerable
+
+    Public Function Create(ByVal className As String, ByVal name As String) As FileShare
+        Return New FileShare With {.Name = name}
+    End Function
+
+    Public Sub Delete(ByVal className As String, ByVal name As String)
+        RunNet("usershare delete " & Quote(name))
+    End Sub
 
     Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
         Dim shares As New List(Of FileShare)
@@ -47,8 +62,14 @@ Public Class FileService
     End Function
 End Class
 
-' One share: its name and the folder it shares.
+' One share: its name and the folder it shares. SetInfo shares the folder under the name;
+' MaxUserCount is only kept.
 Public Class FileShare
     Public Property Name As String
     Public Property Path As String
+    Public Property MaxUserCount As Integer
+
+    Public Sub SetInfo()
+        RunNet("usershare add " & Quote(Name) & " " & Quote(Path))
+    End Sub
 End Class

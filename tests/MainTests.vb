@@ -1,8 +1,10 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Each test drives the program's own forms, as My.Forms makes them, and closes them after.
-Public Class MainTests
+Partial Public Class MainTests
     Implements IDisposable
+
+    Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sharemanager-test")).FullName
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -12,13 +14,12 @@ Public Class MainTests
 
     <Fact>
     Public Sub StartListsUsershares()
-        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sharemanager-test")).FullName
-        FileServiceStub.RunNet("usershare add smtest_start " & folder)
+        FileServiceStub.RunNet("usershare add smtest_start " & Folder)
         Try
             ShareManager.My.Forms.Main.Show()
             Dim row As ListViewItem = ShareManager.My.Forms.Main.shares.FindItemWithText("smtest_start")
             Assert.NotNull(row)
-            Assert.Equal(folder, row.SubItems(1).Text)
+            Assert.Equal(Folder, row.SubItems(1).Text)
         Finally
             FileServiceStub.RunNet("usershare delete smtest_start")
         End Try
