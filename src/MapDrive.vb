@@ -9,8 +9,9 @@ Public Class MapDrive
         'Remove the drive letters that are currently in use from the list displayed to the user.
         For Each objDrive As DriveInfo In DriveInfo.GetDrives
             ' DriveInfo.Name has the form "C:\", so its first two characters match the list
-            ' entries; removing an entry that is not listed does nothing.
-            DriveLetter.Items.Remove(objDrive.Name.Substring(0, 2))
+            ' entries (a shorter name, such as "/", is taken whole); removing an entry that is not
+            ' listed does nothing.
+            DriveLetter.Items.Remove(Strings.Left(objDrive.Name, 2))
         Next
         UserName.Text = Thread.CurrentPrincipal.Identity.Name
 

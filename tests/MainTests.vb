@@ -5,11 +5,27 @@ Partial Public Class MainTests
     Implements IDisposable
 
     Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sharemanager-test")).FullName
+    ' The net stand-in's table of connections, of the tests' own.
+    Private Shared ReadOnly Table As String = Path.Combine(Folder, "net-use")
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("NET_USE_TABLE", Table)
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
             form.Close()
         Next
+        File.Delete(Table)
+    End Sub
+
+    ' Waits, within ten seconds, for what a program that the form started without waiting does.
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim limit As Date = Date.Now.AddSeconds(10)
+        While Not done() AndAlso Date.Now < limit
+            Threading.Thread.Sleep(100)
+        End While
+        Assert.True(done())
     End Sub
 
     <Fact>

@@ -1,0 +1,49 @@
+' Map Drive and Unmap Drive, through Main and MapDrive as the program joins them.
+Partial Public Class MainTests
+
+    Private Shared Function TableText() As String
+        Return If(File.Exists(Table), File.ReadAllText(Table), "")
+    End Function
+
+    ' Maps //fileserver/docs for the user tester through the Map Drive dialog, waits for net to
+    ' record the drive and returns its row in Main.
+    Private Shared Function MapThroughDialog(ByVal letter As String, ByVal password As String, ByVal persistent As Boolean) As ListViewItem
+        ShareManager.My.Forms.Main.Show()
+        ShareManager.My.Forms.Main.Map.PerformClick()
+        Dim dialog As MapDrive = ShareManager.My.Forms.MapDrive
+        dialog.DriveLetter.Text = letter
+        dialog.RemotePath.Text = "//fileserver/docs"
+        dialog.UserName.Text = "tester"
+        dialog.Password.Text = password
+        dialog.PersistentConn.Checked = persistent
+        dialog.CreateMap.PerformClick()
+        Assert.True(dialog.IsDisposed)
+        WaitFor(Function() TableText().Contains(letter & vbTab))
+        Return ShareManager.My.Forms.Main.maps.FindItemWithText(letter)
+    End Function
+
+    <Fact>
+    Public Sub MapDriveRecordsTheConnectionAndItsRow()
+        Dim row As ListViewItem = MapThroughDialog("Z:", "", True)
+        Assert.Equal("Z:" & vbTab & "//fileserver/docs" & vbTab & "tester" & vbTab & "Yes" & vbLf, TableText())
+        Assert.Equal({"Z:", "//fileserver/docs", "Yes", "tester"}, row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(item) item.Text))
+    End Sub
+
+    <Fact>
+    Public Sub MapDriveWithAPasswordMapsAndKeepsNoPassword()
+        MapThroughDialog("Y:", "secret", False)
+        Assert.Equal("Y:" & vbTab & "//fileserver/docs" & vbTab & "tester" & vbTab & "No" & vbLf, TableText())
+    End Sub
+
+    <Fact>
+    Public Sub UnmapDriveRemovesTheSelectedConnectionAndRowOnly()
+        Dim row As ListViewItem = MapThroughDialog("X:", "", False)
+        Dim main As Main = ShareManager.My.Forms.Main
+        main.Unmap.PerformClick()
+        Assert.Equal(1, main.maps.Items.Count)
+        row.Selected = True
+        main.Unmap.PerformClick()
+        WaitFor(Function() TableText() = "")
+        Assert.Equal(0, main.maps.Items.Count)
+    End Sub
+End Class
