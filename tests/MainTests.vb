@@ -7,9 +7,12 @@ Partial Public Class MainTests
     Private Shared ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sharemanager-test")).FullName
     ' The net stand-in's table of connections, of the tests' own.
     Private Shared ReadOnly Table As String = Path.Combine(Folder, "net-use")
+    ' Where the Explorer stand-in writes what it was asked to open.
+    Private Shared ReadOnly ExplorerLog As String = Path.Combine(Folder, "explorer-log")
 
     Public Sub New()
         Environment.SetEnvironmentVariable("NET_USE_TABLE", Table)
+        Environment.SetEnvironmentVariable("EXPLORER_LOG", ExplorerLog)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -17,6 +20,7 @@ Partial Public Class MainTests
             form.Close()
         Next
         File.Delete(Table)
+        File.Delete(ExplorerLog)
     End Sub
 
     ' Waits, within ten seconds, for what a program that the form started without waiting does.
