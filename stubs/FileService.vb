@@ -1,8 +1,8 @@
 ' Stand-in for the Windows file-sharing service (LanmanServer) that GetObject reaches through
 ' ADSI as "WinNT://<machine>/LanmanServer,FileService", which Mono cannot reach. Its shares are
-' this machine's Samba usershares, read and written with Samba's `net usershare`. The project compiles this
-' file only where the OS is not Windows; there, GetObject in Main and CreateShare calls the
-' function below instead of Visual Basic's.
+' this machine's Samba usershares, read and written with Samba's `net usershare`. The project
+' compiles this file only where the OS is not Windows; there, GetObject in Main and CreateShare
+' calls the function below instead of Visual Basic's.
 Module FileServiceStub
 
     Public Function GetObject(ByVal PathName As String) As Object
