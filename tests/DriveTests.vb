@@ -1,10 +1,6 @@
 ' Map Drive and Unmap Drive, through Main and MapDrive as the program joins them.
 Partial Public Class MainTests
 
-    Private Shared Function TableText() As String
-        Return If(File.Exists(Table), File.ReadAllText(Table), "")
-    End Function
-
     ' Maps //fileserver/docs for the user tester through the Map Drive dialog, waits for net to
     ' record the drive and returns its row in Main.
     Private Shared Function MapThroughDialog(ByVal letter As String, ByVal password As String, ByVal persistent As Boolean) As ListViewItem
@@ -18,21 +14,21 @@ Partial Public Class MainTests
         dialog.PersistentConn.Checked = persistent
         dialog.CreateMap.PerformClick()
         Assert.True(dialog.IsDisposed)
-        WaitFor(Function() TableText().Contains(letter & vbTab))
+        WaitFor(Function() TextOfFile(Table).Contains(letter & vbTab))
         Return ShareManager.My.Forms.Main.maps.FindItemWithText(letter)
     End Function
 
     <Fact>
     Public Sub MapDriveRecordsTheConnectionAndItsRow()
         Dim row As ListViewItem = MapThroughDialog("Z:", "", True)
-        Assert.Equal("Z:" & vbTab & "//fileserver/docs" & vbTab & "tester" & vbTab & "Yes" & vbLf, TableText())
+        Assert.Equal("Z:" & vbTab & "//fileserver/docs" & vbTab & "tester" & vbTab & "Yes" & vbLf, TextOfFile(Table))
         Assert.Equal({"Z:", "//fileserver/docs", "Yes", "tester"}, row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(item) item.Text))
     End Sub
 
     <Fact>
     Public Sub MapDriveWithAPasswordMapsAndKeepsNoPassword()
         MapThroughDialog("Y:", "secret", False)
-        Assert.Equal("Y:" & vbTab & "//fileserver/docs" & vbTab & "tester" & vbTab & "No" & vbLf, TableText())
+        Assert.Equal("Y:" & vbTab & "//fileserver/docs" & vbTab & "tester" & vbTab & "No" & vbLf, TextOfFile(Table))
     End Sub
 
     <Fact>
@@ -43,7 +39,7 @@ Partial Public Class MainTests
         Assert.Equal(1, main.maps.Items.Count)
         row.Selected = True
         main.Unmap.PerformClick()
-        WaitFor(Function() TableText() = "")
+        WaitFor(Function() TextOfFile(Table) = "")
         Assert.Equal(0, main.maps.Items.Count)
     End Sub
 End Class

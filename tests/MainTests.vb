@@ -23,6 +23,11 @@ Partial Public Class MainTests
         File.Delete(ExplorerLog)
     End Sub
 
+    ' What a stand-in has written to the file so far; nothing when it has written none.
+    Private Shared Function TextOfFile(ByVal filePath As String) As String
+        Return If(File.Exists(filePath), File.ReadAllText(filePath), "")
+    End Function
+
     ' Waits, within ten seconds, for what a program that the form started without waiting does.
     Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
         Dim limit As Date = Date.Now.AddSeconds(10)
