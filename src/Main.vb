@@ -61,10 +61,13 @@ Public Class Main
             procInfoNet.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & _
               "\net"
             procInfoNet.Arguments = "use " & maps.SelectedItems(0).Text & " /delete"
-            ' Process.Start does not wait for net to finish, so the row is removed before the
-            ' unmap is known to have happened.
-            System.Diagnostics.Process.Start(procInfoNet)
-            maps.SelectedItems(0).Remove()
+            ' The row is removed only when net has unmapped the drive.
+            Using net As Process = System.Diagnostics.Process.Start(procInfoNet)
+                net.WaitForExit()
+                If net.ExitCode = 0 Then
+                    maps.SelectedItems(0).Remove()
+                End If
+            End Using
         End If
     End Sub
 
@@ -107,16 +110,19 @@ Public Class Main
                 searcher = New System.Management.ManagementObjectSearcher("SELECT * FROM Win32_NetworkConnection WHERE LocalName = '" & drive.Name.Substring(0, 2) & "'")
                 ' Subitems are added in the column order set in Main_Load: Path, Persistent, User.
                 ' If no connection matches, the row shows only the drive letter.
-                For Each netObj In searcher.Get()
-                    colMap.SubItems.Add(netObj("RemotePath").ToString())
-                    ' Any value other than False is shown as Yes.
-                    If netObj("Persistent") = "False" Then
-                        Persistent = "No"
-                    Else : Persistent = "Yes"
-                    End If
-                    colMap.SubItems.Add(Persistent)
-                    colMap.SubItems.Add(netObj("UserName").ToString())
-                Next
+                Using results As ManagementObjectCollection = searcher.Get()
+                    For Each netObj In results
+                        colMap.SubItems.Add(netObj("RemotePath").ToString())
+                        ' Any value other than False is shown as Yes.
+                        If netObj("Persistent") = "False" Then
+                            Persistent = "No"
+                        Else : Persistent = "Yes"
+                        End If
+                        colMap.SubItems.Add(Persistent)
+                        colMap.SubItems.Add(netObj("UserName").ToString())
+                    Next
+                End Using
+                searcher.Dispose()
             End If
         Next
     End Sub

@@ -20,6 +20,7 @@ Public Class MapDrive
     Private Sub CreateMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateMap.Click
         Try
             Dim persistent As String
+            Dim net As Process
             If PersistentConn.Checked Then
                 ' These are the values the /PERSISTENT switch takes.
                 persistent = "Yes"
@@ -31,16 +32,21 @@ Public Class MapDrive
                 Dim loadnow As New ProcessStartInfo
                 loadnow.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
                 loadnow.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
-                ' Net runs without being waited on, so the list entry below is added whatever
-                ' net's result.
-                Process.Start(loadnow)
+                net = Process.Start(loadnow)
             Else
                 Dim loadnow2 As New ProcessStartInfo
                 loadnow2.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
                 ' The password goes as the positional argument right after the remote path.
                 loadnow2.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " " & QuoteArg(Password.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
-                Process.Start(loadnow2)
+                net = Process.Start(loadnow2)
             End If
+            ' The drive is listed only when net has mapped it; a failure goes to the message below.
+            Using net
+                net.WaitForExit()
+                If net.ExitCode <> 0 Then
+                    Throw New IOException("net use exited with code " & net.ExitCode & ".")
+                End If
+            End Using
             'Add proper information into maps listview
             With Main.maps.Items.Add(DriveLetter.Text)
                 .SubItems.Add(RemotePath.Text)

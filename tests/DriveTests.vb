@@ -32,6 +32,30 @@ Partial Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub MapDriveThatNetRefusesShowsTheErrorAndListsNoDrive()
+        ShareManager.My.Forms.Main.Show()
+        ShareManager.My.Forms.Main.Map.PerformClick()
+        Dim dialog As MapDrive = ShareManager.My.Forms.MapDrive
+        dialog.RemotePath.Text = "//fileserver/docs"
+        ' The drive letter stays on the prompt text, which net refuses. The timer closes the
+        ' error message, whose modal loop it ticks in.
+        Dim message As Form = Nothing
+        Using closer As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler closer.Tick, Sub()
+                                        message = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) TypeOf form IsNot Main AndAlso TypeOf form IsNot MapDrive)
+                                        If message IsNot Nothing Then
+                                            closer.Stop()
+                                            message.Close()
+                                        End If
+                                    End Sub
+            dialog.CreateMap.PerformClick()
+        End Using
+        Assert.NotNull(message)
+        Assert.False(dialog.IsDisposed)
+        Assert.Equal(0, ShareManager.My.Forms.Main.maps.Items.Count)
+    End Sub
+
+    <Fact>
     Public Sub UnmapDriveRemovesTheSelectedConnectionAndRowOnly()
         Dim row As ListViewItem = MapThroughDialog("X:", "", False)
         Dim main As Main = ShareManager.My.Forms.Main
