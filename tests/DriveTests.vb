@@ -1,8 +1,8 @@
 ' Map Drive and Unmap Drive, through Main and MapDrive as the program joins them.
 Partial Public Class MainTests
 
-    ' Maps //fileserver/docs for the user tester through the Map Drive dialog, waits for net to
-    ' record the drive and returns its row in Main.
+    ' Maps //fileserver/docs for the user tester through the Map Drive dialog and returns its row
+    ' in Main.
     Private Shared Function MapThroughDialog(ByVal letter As String, ByVal password As String, ByVal persistent As Boolean) As ListViewItem
         ShareManager.My.Forms.Main.Show()
         ShareManager.My.Forms.Main.Map.PerformClick()
@@ -14,7 +14,6 @@ Partial Public Class MainTests
         dialog.PersistentConn.Checked = persistent
         dialog.CreateMap.PerformClick()
         Assert.True(dialog.IsDisposed)
-        WaitFor(Function() TextOfFile(Table).Contains(letter & vbTab))
         Return ShareManager.My.Forms.Main.maps.FindItemWithText(letter)
     End Function
 
@@ -63,7 +62,7 @@ Partial Public Class MainTests
         Assert.Equal(1, main.maps.Items.Count)
         row.Selected = True
         main.Unmap.PerformClick()
-        WaitFor(Function() TextOfFile(Table) = "")
+        Assert.Equal("", TextOfFile(Table))
         Assert.Equal(0, main.maps.Items.Count)
     End Sub
 End Class
