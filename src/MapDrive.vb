@@ -29,16 +29,16 @@ Public Class MapDrive
             End If
             'if no password is entered, the current logged on user is used without prompting for a password
             If Password.Text = "" Then
-                Dim loadnow As New ProcessStartInfo
-                loadnow.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
-                loadnow.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
-                net = Process.Start(loadnow)
+                Dim procInfoNet As New ProcessStartInfo
+                procInfoNet.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
+                procInfoNet.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
+                net = Process.Start(procInfoNet)
             Else
-                Dim loadnow2 As New ProcessStartInfo
-                loadnow2.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
+                Dim procInfoNet As New ProcessStartInfo
+                procInfoNet.FileName = Environment.ExpandEnvironmentVariables("%windir%\system32") & "\net"
                 ' The password goes as the positional argument right after the remote path.
-                loadnow2.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " " & QuoteArg(Password.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
-                net = Process.Start(loadnow2)
+                procInfoNet.Arguments = "use " & QuoteArg(DriveLetter.Text) & " " & QuoteArg(RemotePath.Text) & " " & QuoteArg(Password.Text) & " /USER:" & QuoteArg(UserName.Text) & " /PERSISTENT:" & persistent
+                net = Process.Start(procInfoNet)
             End If
             ' The drive is listed only when net has mapped it; a failure goes to the message below.
             Using net
