@@ -13,8 +13,8 @@ Public Class CreateShare
     Private Sub ShareFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShareFolder.Click
         ' Binds late to the local machine's file service through ADSI.
         Dim objShare As Object = GetObject("WinNT://" & Environment.MachineName & "/LanmanServer,FileService")
-        Dim objNewShare As Object = objShare.Create("FileShare", "" + ShareName.Text + "")
-        objNewShare.Path = "" & LocalPath.Text & ""
+        Dim objNewShare As Object = objShare.Create("FileShare", ShareName.Text)
+        objNewShare.Path = LocalPath.Text
         ' -1 means no limit on concurrent users.
         objNewShare.MaxUserCount = -1
         ' The share is created only when SetInfo commits it; if that throws, the list is not

@@ -43,7 +43,7 @@ Public Class Main
         If shares.SelectedItems.Count > 0 Then
             Dim compMgmt As Object
             compMgmt = GetObject("WinNT://" & Environment.MachineName & "/LanmanServer,FileService")
-            compMgmt.Delete("FileShare", "" & shares.SelectedItems(0).Text & "")
+            compMgmt.Delete("FileShare", shares.SelectedItems(0).Text)
             ' This runs only after Delete returns, so an exception from Delete leaves the row in
             ' the list.
             shares.SelectedItems(0).Remove()
@@ -73,20 +73,19 @@ Public Class Main
 
     Private Sub OpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolder.Click
         If shares.SelectedItems.Count > 0 Then
-            Shell("explorer.exe" & " " & shares.SelectedItems(0).SubItems(1).Text, AppWinStyle.MinimizedFocus)
+            Shell("explorer.exe " & shares.SelectedItems(0).SubItems(1).Text, AppWinStyle.MinimizedFocus)
         End If
     End Sub
 
     Private Sub OpenLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenLocation.Click
         If maps.SelectedItems.Count > 0 Then
-            Shell("explorer.exe" & " " & maps.SelectedItems(0).Text, AppWinStyle.MinimizedFocus)
+            Shell("explorer.exe " & maps.SelectedItems(0).Text, AppWinStyle.MinimizedFocus)
         End If
     End Sub
 
     Private Sub GetShares()
         Dim compMgmt, colShare, objShare As Object
-        Dim sComputer As Object = Environment.MachineName
-        compMgmt = GetObject("WinNT://" & sComputer & "/LanmanServer,FileService")
+        compMgmt = GetObject("WinNT://" & Environment.MachineName & "/LanmanServer,FileService")
         For Each objShare In compMgmt
             ' The share name is column 0, which RemShare passes to Delete.
             colShare = shares.Items.Add(objShare.name)
